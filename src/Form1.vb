@@ -18,6 +18,7 @@ Public Class Form1
         Dim key As RegistryKey
         Dim i As Integer
 
+        '設定名の初期値は空文字(Nothingのままではreg_writeの文字列配列に書けない)
         For i = 0 To 19
             setumei(i) = ""
         Next i
